@@ -342,7 +342,7 @@ Partial Public Class Form1
         If progstart Then cbxLeitungregendauer_SelectedIndexChanged(Me, Nothing)
     End Sub
 
-    Private Sub btnBerechnen_Click(sender As Object, e As EventArgs)
+    Private Sub btnBerechnen_Click(sender As Object, e As EventArgs) Handles btnBerechnen.Click
         Dim I, J As Integer
         Dim vms, qls As Single
         Dim text As String
@@ -385,15 +385,15 @@ Partial Public Class Form1
         Next
 
     End Sub
-    Private Sub rbtHd07_Click(sender As Object, e As EventArgs)
+    Private Sub rbtHd07_Click(sender As Object, e As EventArgs) Handles rbtHd07.Click
         lbxQuerschnitte.Items.Clear()
     End Sub
 
-    Private Sub rbtHd1_Click(sender As Object, e As EventArgs)
+    Private Sub rbtHd1_Click(sender As Object, e As EventArgs) Handles rbtHd1.Click
         lbxQuerschnitte.Items.Clear()
     End Sub
 
-    Private Sub cbxBemessung_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbxBemessung_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbxBemessung.SelectedIndexChanged
         ' Index -1, set when the preset is cleared, matches no case, so the three combo boxes keep
         ' their current values.
         Select Case sender.SelectedIndex

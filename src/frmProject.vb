@@ -84,7 +84,7 @@ Public Class frmProject
         Form1.cbxMaxereignis.SelectedIndex = 0
         Form1.cbxJaerigkeit.SelectedIndex = 1 '1a
 
-        If ModulBasics.ralvinia = True Then
+        If ModulBasics.bochum = True Then
             Form1.chkDrossel.Checked = False
             Form1.txtQdr.Enabled = False
         Else

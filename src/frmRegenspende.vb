@@ -75,6 +75,12 @@ Public Class frmRegenspende
         End Select
     End Sub
 
+    Private Sub DruckenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckenToolStripMenuItem.Click
+
+        FormDrucken.ShowDialog()
+
+    End Sub
+
     Private Sub EndeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EndeToolStripMenuItem.Click
 
         Me.Close()

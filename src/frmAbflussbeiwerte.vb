@@ -1,0 +1,6 @@
+Public Class frmAbflussbeiwerte
+
+    Private Sub btnSchliessen_Click(sender As Object, e As EventArgs) Handles btnSchliessen.Click
+        Me.Close()
+    End Sub
+End Class
