@@ -108,7 +108,7 @@ Partial Class frmFlaeche
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnAbbrechen
-        Me.ClientSize = New System.Drawing.Size(424, 140)
+        Me.ClientSize = New System.Drawing.Size(424, 165)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnAbbrechen)
         Me.Controls.Add(Me.btnOK)

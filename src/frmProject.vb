@@ -96,6 +96,7 @@ Public Class frmProject
 
         Form1.txtProjektname.Text = txtProjectname.Text
         loadregenspende(ModulBasics.rsppfad, True)
+        rspfile = ModulBasics.rsppfad
 
         'Flächen zurücksetzen
         Form1.lbxFlaeche.Items.Clear()

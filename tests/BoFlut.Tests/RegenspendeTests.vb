@@ -4,8 +4,11 @@ Public Class RegenspendeTests
     <Fact>
     Sub Editor_neu_speichern_unter_und_laden()
         Lauf(Sub()
+                 NeuesProjekt("Regen")
                  Dim datei = Path.Combine(Ordner, "Teststadt.rsp")
                  Antworte(Sub(f)
+                              ' Der Editor zeigt die Regenspende des Projekts.
+                              Assert.Equal("226,6", frmRegenspende.DataGridView1(1, 0).Value)
                               frmRegenspende.NeuToolStripMenuItem.PerformClick()
                               frmRegenspende.txtNsstadt.Text = "Teststadt"
                               For j = 0 To 16
