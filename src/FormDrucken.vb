@@ -35,22 +35,23 @@ Public Class FormDrucken
             e.Graphics.ResetTransform()
             e.Graphics.ScaleTransform(0.72, 0.72)
         End If
-        Using font As New Font("Courier New", 8)
+        Dim bild As Image = Form1.PictureBox1.Image
+        ' Ohne NoClip schneidet Monos PostScript-Ausgabe den Text ganz weg.
+        Using font As New Font("Courier New", 8), format As New StringFormat(StringFormatFlags.NoClip)
             While naechster < absaetze.Count
                 Dim text As String = absaetze(naechster)
                 Dim hoehe As Single
                 If text Is Nothing Then
-                    hoehe = Form1.PictureBox1.Image.Height + font.GetHeight(e.Graphics)
+                    hoehe = bild.Height + font.GetHeight(e.Graphics)
                 Else
                     hoehe = e.Graphics.MeasureString(text, font, rand.Width).Height
                 End If
                 ' Ein Absatz, der nicht mehr passt, beginnt die nächste Seite.
                 If y + hoehe > rand.Bottom And y > rand.Top Then Exit While
                 If text Is Nothing Then
-                    e.Graphics.DrawImage(Form1.PictureBox1.Image, rand.Left, y, Form1.PictureBox1.Image.Width, Form1.PictureBox1.Image.Height)
+                    e.Graphics.DrawImage(bild, rand.Left, y, bild.Width, bild.Height)
                 Else
-                    ' Ohne NoClip schneidet Monos PostScript-Ausgabe den Text ganz weg.
-                    e.Graphics.DrawString(text, font, Brushes.Black, New RectangleF(rand.Left, y, rand.Width, hoehe), New StringFormat(StringFormatFlags.NoClip))
+                    e.Graphics.DrawString(text, font, Brushes.Black, New RectangleF(rand.Left, y, rand.Width, hoehe), format)
                 End If
                 y += hoehe
                 naechster += 1
