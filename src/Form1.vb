@@ -207,13 +207,24 @@ Partial Public Class Form1
 
     End Sub
 
+    ' Mono raises TabPage.Enter on every focus move inside the page, not only when the page is
+    ' entered, and the refresh would clear the row that Ändern or Löschen is about to use. Leave
+    ' comes only when focus leaves the page, so the page refreshes once per entry.
+    Private flaechenseite As Boolean
+
     Private Sub TabPage2_Enter(sender As Object, e As EventArgs) Handles TabPage2.Enter
+        If flaechenseite Then Exit Sub
+        flaechenseite = True
         If lbxFlaeche.SelectedIndex = -1 Then
             btnChangeflaeche.Enabled = False
             btnDelflaeche.Enabled = False
         End If
 
         refreshflaeche()
+    End Sub
+
+    Private Sub TabPage2_Leave(sender As Object, e As EventArgs) Handles TabPage2.Leave
+        flaechenseite = False
     End Sub
 
     Private Sub lbxFlaeche_Click(sender As Object, e As EventArgs) Handles lbxFlaeche.Click

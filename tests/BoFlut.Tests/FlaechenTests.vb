@@ -50,6 +50,8 @@ Public Class FlaechenTests
                  NeuesProjekt("Aendern")
                  NeueFlaeche(1, "120", "Dach Nord")
                  NeueFlaeche(13, "80", "Hof")
+                 ' Focus as a mouse moves it: onto the list before the row is selected, then onto the button.
+                 Form1.lbxFlaeche.Focus()
                  Form1.lbxFlaeche.SelectedIndex = 1
                  Mausklick(Form1.lbxFlaeche)
                  Antworte(Sub(f)
@@ -60,6 +62,7 @@ Public Class FlaechenTests
                               frmFlaeche.cbxTyp.SelectedIndex = 9
                               frmFlaeche.btnOK.PerformClick()
                           End Sub)
+                 Form1.btnChangeflaeche.Focus()
                  Form1.btnChangeflaeche.PerformClick()
                  Assert.Equal(2, flaechen.Length)
                  Assert.StartsWith("Hof                 100,5 m²", Form1.lbxFlaeche.Items(1))
@@ -77,8 +80,10 @@ Public Class FlaechenTests
                  NeueFlaeche(13, "80", "B")
                  NeueFlaeche(9, "30", "C")
                  For Each zeile In {1, 1, 0}
+                     Form1.lbxFlaeche.Focus()
                      Form1.lbxFlaeche.SelectedIndex = zeile
                      Mausklick(Form1.lbxFlaeche)
+                     Form1.btnDelflaeche.Focus()
                      Form1.btnDelflaeche.PerformClick()
                      If zeile = 1 And flaechen.Length = 2 Then
                          Assert.Equal({"A", "C"}, flaechen.Select(Function(fl) fl.bemerkung))
