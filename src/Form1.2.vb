@@ -349,8 +349,8 @@ Partial Public Class Form1
         lbxQuerschnitte.Items.Clear()
         For I = 0 To innendurchmesser.Count - 1
             J = 1
-            ' Tries whole slopes J from 1 to 50 per mille for each diameter. The first slope whose
-            ' capacity qls exceeds abflussmenge ends the search for that diameter.
+            ' Tries whole slopes J from 1 to 50 per mille for each diameter. The first slope that
+            ' is listed below ends the search for that diameter.
             Do
                 If rbtHd07.Checked = True Then
                     prandtlcolebrock07(innendurchmesser(I), 0.4, J, vms, qls)
@@ -358,10 +358,10 @@ Partial Public Class Form1
                     prandtlcolebrock(innendurchmesser(I), 1, J, vms, qls)
                 End If
                 If qls > abflussmenge Then
-                    ' A diameter is listed only at a slope above 1000/DN per mille. For DN100 that
-                    ' is above 10 ‰, for DN200 above 5 ‰. If capacity already exceeds the flow at
-                    ' or below that slope, the search for this diameter ends with no entry.
-                    If J > 1000 / rohrquerschnitt(I) Then
+                    ' A diameter is listed only at a slope of at least 1000/DN per mille. For DN100
+                    ' that is 10 ‰, for DN200 5 ‰. If capacity already exceeds the flow below that
+                    ' slope, the search goes on at the minimum slope.
+                    If J >= 1000 / rohrquerschnitt(I) Then
                         ' If the velocity is outside the range, J keeps rising. A steeper slope is
                         ' tried until one gives a velocity in range or 50 is passed.
                         If vms > txtVmin.Text And vms < txtVmax.Text Then
@@ -376,7 +376,7 @@ Partial Public Class Form1
                             J = 50 'abbrechen
                         End If
                     Else
-                        J = 50 'abbrechen
+                        J = Math.Ceiling(1000 / rohrquerschnitt(I)) - 1 'weiter beim Mindestgefälle
                     End If
                 End If
                 J += 1

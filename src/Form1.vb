@@ -469,9 +469,9 @@ Partial Public Class Form1
 
     Sub refresh19()
 
-        ' All three inputs are required. Otherwise the numerics become 0, since Nothing is 0 for
-        ' value types. CInt and CSng throw on non-numeric text.
-        If txtLeitungsquerschnitt.Text <> "" And txtLeitungsgefaelle.Text <> "" And cbxKb.Text <> "" Then
+        ' All three inputs are required as numbers. Otherwise the numerics become 0, since Nothing
+        ' is 0 for value types.
+        If IsNumeric(txtLeitungsquerschnitt.Text) And IsNumeric(txtLeitungsgefaelle.Text) And IsNumeric(cbxKb.Text) Then
             querschnitt = CInt(txtLeitungsquerschnitt.Text)
             gefaelle = CSng(txtLeitungsgefaelle.Text)
             kb = CSng(cbxKb.Text)
@@ -528,8 +528,8 @@ Partial Public Class Form1
 
         Dim tmpvr(16) As Single
         Dim tmpqdr As Single
-        ' An empty throttle field counts as 0 l/s.
-        If txtQdr.Text <> "" Then
+        ' An empty or non-numeric throttle field counts as 0 l/s.
+        If IsNumeric(txtQdr.Text) Then
             tmpqdr = CSng(txtQdr.Text)
         Else
             tmpqdr = 0
@@ -569,24 +569,28 @@ Partial Public Class Form1
         If tmpvr(tmaxvolume) > 0 And tmpvr(tmaxvolume) < 1 Then
             tmpmstb1 = 200
             skala = 0.1
-        ElseIf tmpvr(tmaxvolume) > 1 And tmpvr(tmaxvolume) < 5 Then
+        ElseIf tmpvr(tmaxvolume) >= 1 And tmpvr(tmaxvolume) < 5 Then
             tmpmstb1 = 40
             skala = 0.5
-        ElseIf tmpvr(tmaxvolume) > 5 And tmpvr(tmaxvolume) < 10 Then
+        ElseIf tmpvr(tmaxvolume) >= 5 And tmpvr(tmaxvolume) < 10 Then
             tmpmstb1 = 20
             skala = 1
-        ElseIf tmpvr(tmaxvolume) > 10 And tmpvr(tmaxvolume) < 50 Then
+        ElseIf tmpvr(tmaxvolume) >= 10 And tmpvr(tmaxvolume) < 50 Then
             tmpmstb1 = 4
             skala = 5
-        ElseIf tmpvr(tmaxvolume) > 50 And tmpvr(tmaxvolume) < 100 Then
+        ElseIf tmpvr(tmaxvolume) >= 50 And tmpvr(tmaxvolume) < 100 Then
             tmpmstb1 = 2
             skala = 10
-        ElseIf tmpvr(tmaxvolume) > 100 And tmpvr(tmaxvolume) < 200 Then
+        ElseIf tmpvr(tmaxvolume) >= 100 And tmpvr(tmaxvolume) < 200 Then
             tmpmstb1 = 1
             skala = 20
-        ElseIf tmpvr(tmaxvolume) > 200 And tmpvr(tmaxvolume) < 500 Then
+        ElseIf tmpvr(tmaxvolume) >= 200 And tmpvr(tmaxvolume) < 500 Then
             tmpmstb1 = 0.4
             skala = 50
+        ElseIf tmpvr(tmaxvolume) >= 500 Then
+            ' A step of 50 m³ per 500 m³ of the maximum keeps the curve within the ten ticks.
+            skala = 50 * Math.Ceiling(tmpvr(tmaxvolume) / 500)
+            tmpmstb1 = 20 / skala
 
         End If
 
@@ -636,6 +640,8 @@ Partial Public Class Form1
                 For i = 0 To 16
                     g.DrawString(niederschlaege(i).dmin.ToString, font, Brushes.Black, New Point(-207, 100 + i * 20))
                 Next
+                font.Dispose()
+                matrix1.Dispose()
             End Using
         End Using
 

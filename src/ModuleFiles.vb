@@ -139,6 +139,8 @@ Module ModuleFiles
         Dim xmlReader As Xml.XmlReader
         ' With no resolver, external DTDs or entities referenced in the file are not fetched.
         xmlReader = New Xml.XmlTextReader(loadfile) With {.XmlResolver = Nothing}
+        ' Using closes the file also when a value cannot be read.
+        Using xmlReader
         With xmlReader
             Do While xmlReader.Read()
                 Select Case xmlReader.NodeType
@@ -353,6 +355,7 @@ Module ModuleFiles
             ' xmlReader schließen
             .Close()
         End With
+        End Using
 
         ' The path has no directory, so it resolves against the current working directory. When no
         ' file for the town exists there, one is created from the grid just filled.
@@ -417,6 +420,7 @@ Module ModuleFiles
         ' stored even if reading later fails.
         My.Settings.Regenspende = filename
 
+        Using xmlreader
         With xmlreader
             Do While xmlreader.Read()
                 Select Case xmlreader.NodeType
@@ -462,5 +466,6 @@ Module ModuleFiles
             ' xmlReader schließen
             .Close()
         End With
+        End Using
     End Sub
 End Module

@@ -56,7 +56,7 @@ Public Class frmRegenspende
     End Sub
     Private Sub eingabekontrolle(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles M_EingabeKontroll.KeyDown
         Select Case e.KeyCode
-            Case Keys.Back
+            Case Keys.Back, Keys.Delete, Keys.Left, Keys.Right, Keys.Up, Keys.Down, Keys.Home, Keys.End
                 Exit Sub
             Case Keys.Decimal
                 Exit Sub

@@ -63,8 +63,11 @@ Public Class GleichungenTests
                  ' DIN 1986-100: r(5,5) für das Dach, r(5,2) für das Grundstück
                  Assert.Equal("9,47 l/s", Form1.lblSummeabfluss.Text)
                  Form1.btnBerechnen.PerformClick()
+                 ' Ab DN150 trägt die Leitung den Abfluss schon unter dem Mindestgefälle von 1000/DN ‰.
                  Assert.Equal({"DN100 Innendurchmesser=96mm    Gefälle=48‰    qls=9,5l/s    vms=1,76m/s",
-                               "DN125 Innendurchmesser=113mm    Gefälle=21‰    qls=9,6l/s    vms=1,28m/s"}, Form1.lbxQuerschnitte.Items.Cast(Of String))
+                               "DN125 Innendurchmesser=113mm    Gefälle=21‰    qls=9,6l/s    vms=1,28m/s",
+                               "DN150 Innendurchmesser=146mm    Gefälle=7‰    qls=10,8l/s    vms=0,86m/s"}, Form1.lbxQuerschnitte.Items.Cast(Of String).Take(3))
+                 Assert.Equal("DN300 Innendurchmesser=290mm    Gefälle=4‰    qls=49,9l/s    vms=1,01m/s", Form1.lbxQuerschnitte.Items(6))
                  Form1.rbtHd1.PerformClick()
                  Assert.Empty(Form1.lbxQuerschnitte.Items)
                  Form1.btnBerechnen.PerformClick()

@@ -9,6 +9,15 @@ Public Class RegenspendeTests
                  Antworte(Sub(f)
                               ' Der Editor zeigt die Regenspende des Projekts.
                               Assert.Equal("226,6", frmRegenspende.DataGridView1(1, 0).Value)
+                              ' In einer Zelle gehen Entf, Pfeile, Pos1 und Ende durch, Buchstaben nicht.
+                              frmRegenspende.DataGridView1.CurrentCell = frmRegenspende.DataGridView1(1, 0)
+                              frmRegenspende.DataGridView1.BeginEdit(True)
+                              For Each taste In {Keys.Delete, Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.A}
+                                  Dim druck As New KeyEventArgs(taste)
+                                  GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmRegenspende.DataGridView1.EditingControl, {druck})
+                                  Assert.Equal(taste = Keys.A, druck.SuppressKeyPress)
+                              Next
+                              frmRegenspende.DataGridView1.CancelEdit()
                               frmRegenspende.NeuToolStripMenuItem.PerformClick()
                               frmRegenspende.txtNsstadt.Text = "Teststadt"
                               For j = 0 To 16
