@@ -1,6 +1,6 @@
 Imports System.IO
 
-Partial Public Class Form1
+Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     'Wird vom Windows Form-Designer benötigt.

@@ -14,7 +14,7 @@ Public Class frmProject
         Me.Top = Form1.Top + 20
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnRegenspende.Click
+    Private Sub btnRegenspende_Click(sender As Object, e As EventArgs) Handles btnRegenspende.Click
         Dim ret As DialogResult = frmRegenspende.OpenFileDialog1.ShowDialog
         If ret = Windows.Forms.DialogResult.OK Then
             ' rsppfad keeps the full path for loading; the box shows only the file name.
