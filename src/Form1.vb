@@ -537,7 +537,7 @@ Partial Public Class Form1
 
         lbxGleichung20.Items.Clear()
 
-        Dim tminvolume, tmaxvolume As Single
+        Dim tminvolume, tmaxvolume As Integer
 
         For i As Integer = 0 To 16
 
@@ -551,8 +551,7 @@ Partial Public Class Form1
                 tmpvr(i) = 0
             End If
 
-            ' Strict > keeps the earliest duration when maxima tie. The Single index is converted
-            ' implicitly.
+            ' Strict > keeps the earliest duration when maxima tie.
             If tmpvr(i) > tmpvr(tmaxvolume) Then tmaxvolume = i
 
             If tmpvr(i) < tmpvr(tminvolume) Then tminvolume = i

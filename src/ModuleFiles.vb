@@ -166,7 +166,7 @@ Module ModuleFiles
                                     Case "Flaeche"
                                         flaechen(flaechen.Length - 1).flaeche = Convert.ToSingle(xmlReader.Value)
                                     Case "Bemerkung"
-                                        flaechen(flaechen.Length - 1).bemerkung = CType(xmlReader.Value, String)
+                                        flaechen(flaechen.Length - 1).bemerkung = xmlReader.Value
                                     Case "Dach"
                                         flaechen(flaechen.Length - 1).dach = CType(xmlReader.Value, Boolean)
                                 End Select
@@ -294,9 +294,8 @@ Module ModuleFiles
                                     Case "Stadt"
                                         ' Replaced after the read loop by the text derived from
                                         ' the town name.
-                                        Form1.StatusStrip1.Items(1).Text = "Regenspende: " & xmlReader.Value.ToString & "/" & System.IO.Path.GetFileName(My.Settings.Regenspende)
-                                        Dim abortselect As Boolean = True
-                                        frmRegenspende.txtNsstadt.Text = xmlReader.Value.ToString
+                                        Form1.StatusStrip1.Items(1).Text = "Regenspende: " & xmlReader.Value & "/" & System.IO.Path.GetFileName(My.Settings.Regenspende)
+                                        frmRegenspende.txtNsstadt.Text = xmlReader.Value
 
                                 End Select
                             End While
@@ -313,7 +312,7 @@ Module ModuleFiles
                                     Case "Drosselvorgabe"
                                         Form1.chkDrossel.Checked = CType(xmlReader.Value, Boolean)
                                     Case "Qdr"
-                                        Form1.txtQdr.Text = CType(xmlReader.Value, String)
+                                        Form1.txtQdr.Text = xmlReader.Value
                                     Case "Jährlichkeit18"
                                         Form1.cbxMaxereignis.SelectedIndex = CType(xmlReader.Value, Integer)
                                 End Select
@@ -431,10 +430,10 @@ Module ModuleFiles
 
                                 Select Case xmlreader.Name
                                     Case "Stadt"
-                                        Form1.StatusStrip1.Items(1).Text = "Regenspende: " & xmlreader.Value.ToString & "/" & System.IO.Path.GetFileName(My.Settings.Regenspende)
+                                        Form1.StatusStrip1.Items(1).Text = "Regenspende: " & xmlreader.Value & "/" & System.IO.Path.GetFileName(My.Settings.Regenspende)
                                         ' With edit False only niederschlaege and the status bar
                                         ' change, and the town box and grid keep their contents.
-                                        If edit = True Then frmRegenspende.txtNsstadt.Text = xmlreader.Value.ToString
+                                        If edit = True Then frmRegenspende.txtNsstadt.Text = xmlreader.Value
 
                                 End Select
                             End While

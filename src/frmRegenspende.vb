@@ -67,7 +67,7 @@ Public Class frmRegenspende
             Case Is > Keys.D9
                 ' NumPad0 to NumPad9, Decimal and Oemcomma all lie above D9 in Keys, so they need
                 ' their own cases.
-                If CInt(e.KeyCode) >= CInt(Keys.NumPad0) And CInt(e.KeyCode) <= CInt(Keys.NumPad9) Then
+                If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
                     Exit Sub
                 Else
                     e.SuppressKeyPress = True
