@@ -97,8 +97,8 @@ Public Class frmRegenspende
             Exit Sub
         End If
 
-        ' 1 is DialogResult.OK. Cancel leaves rspfile and changed untouched.
-        If SaveFileDialog1.ShowDialog = 1 Then
+        ' Cancel leaves rspfile and changed untouched.
+        If SaveFileDialog1.ShowDialog = DialogResult.OK Then
             rspfile = SaveFileDialog1.FileName
             saveregenspende(rspfile)
             contextchanged = True
