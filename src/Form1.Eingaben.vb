@@ -282,7 +282,7 @@ Partial Class Form1
         End If
     End Sub
 
-#Region "Tab 4"
+#Region "Leitungen"
     Private Sub lbxLeitung_Click(sender As Object, e As EventArgs) Handles lbxLeitung.Click
         dachflaeche = 0
         restflaeche = 0

@@ -5,7 +5,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' Führt die Tests auf einem einzigen UI-Thread aus, wie das Programm selbst läuft, und
-''' beantwortet die modalen Fenster, die ein Job öffnet, der Reihe nach.
+''' beantwortet die modalen Fenster, die ein Test öffnet, der Reihe nach.
 ''' </summary>
 Friend Module Programm
     Private ReadOnly auftraege As New BlockingCollection(Of Action)
@@ -59,9 +59,9 @@ Friend Module Programm
     End Property
 
     ''' <summary>
-    ''' Startet das Programm neu in einem leeren Ordner und führt dann job auf dem UI-Thread aus.
+    ''' Startet das Programm neu in einem leeren Ordner und führt dann ablauf auf dem UI-Thread aus.
     ''' </summary>
-    Sub Lauf(job As Action)
+    Sub Lauf(ablauf As Action)
         If faden Is Nothing Then
             faden = New Thread(Sub()
                                    Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
@@ -84,7 +84,7 @@ Friend Module Programm
                               antworten.Clear()
                               zuletzt = Nothing
                               Neustart()
-                              job()
+                              ablauf()
                               Assert.Empty(antworten)
                           Catch ex As Exception
                               If fehler Is Nothing Then fehler = ex
@@ -92,7 +92,7 @@ Friend Module Programm
                               fertig.Set()
                           End Try
                       End Sub)
-        If Not fertig.Wait(60000) Then Throw New TimeoutException("Job hängt")
+        If Not fertig.Wait(60000) Then Throw New TimeoutException("Test hängt")
         If fehler IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(fehler).Throw()
     End Sub
 
