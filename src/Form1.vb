@@ -633,7 +633,7 @@ Partial Public Class Form1
                 g.DrawString("t/min", font, Brushes.Black, New Point(0, 223))
                 ' Rotating by −90° about (font height/2, 50) turns the text vertical. A label at
                 ' (−207, 100+20·i) lands near x = 56+20·i, y = 263, under duration tick i.
-                matrix1.RotateAt(-90, New PointF((font.Height / 2) + 0, 50))
+                matrix1.RotateAt(-90, New PointF(font.Height / 2, 50))
                 g.Transform = matrix1
                 g.DrawString("v/m³", font, Brushes.Black, New Point(-207, 77))
                 For i = 0 To 16
